@@ -414,14 +414,8 @@ Public Class frmmain
         If MessageBox.Show("リストを初期化してもよろしいですか？", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
-        ' SelectAll needs MultiSelect. Each removal raises RowsRemoved, and the last one disables
-        ' the menu items.
-        dv.MultiSelect = True
-        dv.SelectAll()
-        For Each dgr As DataGridViewRow In dv.SelectedRows
-            dv.Rows.Remove(dgr)
-        Next
-        dv.MultiSelect = False
+        ' Clearing the rows raises RowsRemoved, which disables the menu items.
+        dv.Rows.Clear()
     End Sub
 
     Private Sub リストから削除CToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles リストから削除CToolStripMenuItem.Click, 削除.Click
