@@ -19,27 +19,28 @@ Public Class frmmain
 
         ' The file is opened as an image here; the bitmap is released once the EXIF date has been
         ' read.
-        Dim bmp As New System.Drawing.Bitmap(strpath)
-        dv.Columns(4).Visible = True
-        dv.CurrentCell = dv(4, dv.RowCount - 1)
+        Using bmp As New System.Drawing.Bitmap(strpath)
+            dv.Columns(4).Visible = True
+            dv.CurrentCell = dv(4, dv.RowCount - 1)
 
-        Dim pitem As Imaging.PropertyItem
-        Dim ResultDate As DateTime
-        Dim DateString As String
-        For Each pitem In bmp.PropertyItems
-            ' EXIF tag 0x9003 with type 2 (ASCII) holds the capture time as "yyyy:MM:dd HH:mm:ss"
-            ' plus a trailing NUL, which is trimmed before parsing.
-            If pitem.Id = &H9003 And pitem.Type = 2 Then
-                DateString = System.Text.Encoding.ASCII.GetString(pitem.Value)
-                DateString = DateString.Trim(ControlChars.NullChar)
-                ResultDate = DateTime.ParseExact(DateString, "yyyy:MM:dd HH:mm:ss", Nothing)
-                ' The fixed-width yyyyMMdd_HHmmss text sorts in time order as a plain string,
-                ' which the sorts on column 4 rely on. Rows without the tag leave this cell
-                ' Nothing.
-                dv.CurrentCell.Value = ResultDate.ToString("yyyyMMdd_HHmmss")
-            End If
-        Next pitem
-        bmp.Dispose()
+            Dim pitem As Imaging.PropertyItem
+            Dim ResultDate As DateTime
+            Dim DateString As String
+            For Each pitem In bmp.PropertyItems
+                ' EXIF tag 0x9003 with type 2 (ASCII) holds the capture time as "yyyy:MM:dd HH:mm:ss"
+                ' plus a trailing NUL, which is trimmed before parsing.
+                If pitem.Id = &H9003 And pitem.Type = 2 Then
+                    DateString = System.Text.Encoding.ASCII.GetString(pitem.Value)
+                    DateString = DateString.Trim(ControlChars.NullChar)
+                    ' The fixed-width yyyyMMdd_HHmmss text sorts in time order as a plain string,
+                    ' which the sorts on column 4 rely on. Rows without the tag, or with a blank or
+                    ' malformed date in it, leave this cell Nothing.
+                    If DateTime.TryParseExact(DateString, "yyyy:MM:dd HH:mm:ss", Nothing, Globalization.DateTimeStyles.None, ResultDate) Then
+                        dv.CurrentCell.Value = ResultDate.ToString("yyyyMMdd_HHmmss")
+                    End If
+                End If
+            Next pitem
+        End Using
         dv.Columns(4).Visible = False
     End Sub
     ''' <summary>
@@ -257,8 +258,7 @@ Public Class frmmain
         If rbtnsakifold2.Checked = True Then
             If Trim(txtsakifold.Text) = "" Then
                 rbtnsakifold1.Checked = True
-            End If
-            If System.IO.Directory.Exists(txtsakifold.Text) = False Then
+            ElseIf System.IO.Directory.Exists(txtsakifold.Text) = False Then
                 MessageBox.Show("保存先フォルダが存在しません。指定フォルダを確認してください。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -282,15 +282,16 @@ Public Class frmmain
             End If
 
             '重複チェック.
-            If System.IO.File.Exists(newname) = True And (dv(0, index).Value.ToString <> dv(1, index).Value.ToString) Then
+            ' Only a file that keeps both its name and its folder may find itself at newname.
+            If System.IO.File.Exists(newname) = True And (dv(0, index).Value.ToString <> dv(1, index).Value.ToString Or (rbtnsakifold2.Checked = True And txtsakifold.Text <> System.IO.Path.GetDirectoryName(fname))) Then
                 For idx = 2 To 9999
                     If System.IO.File.Exists(newname.Substring(0, newname.Length - System.IO.Path.GetExtension(newname).Length) & "(" & idx.ToString & ")" & System.IO.Path.GetExtension(newname)) = False Then
                         newname = newname.Substring(0, newname.Length - System.IO.Path.GetExtension(newname).Length) & "(" & idx.ToString & ")" & System.IO.Path.GetExtension(newname)
                         Exit For
                     Else
                         ' If every numbered name is taken, newname still points at the existing
-                        ' file. Move then throws, the empty Catch below skips it, and the row
-                        ' stays listed.
+                        ' file. Move then throws, the empty Catch below skips it, and a row whose
+                        ' name was changed stays listed.
                         If idx = 9999 Then
                             MessageBox.Show("同じ名前のファイルが多すぎます。" & vbCrLf & "リネームできないファイルが存在します。", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If

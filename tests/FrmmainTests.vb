@@ -78,6 +78,9 @@ Public Class FrmmainTests
         Assert.Equal({".jpg", ".jpg"}, Column(2))
         Assert.Equal(dated, Column(3)(0))
         Assert.Equal({"20210304_050607", Nothing}, Column(4))
+        ' A capture-date tag that holds no real date ("0000:00:00 00:00:00") lists the photo undated.
+        Invoke("adddata", Photo("zerodate.jpg", "zero.jpg"))
+        Assert.Equal({"20210304_050607", Nothing, Nothing}, Column(4))
         For Each name In {"x.jpg", "x.JPEG", "x.jpeg"}
             Assert.True(Invoke("chkjpeg", name))
         Next
@@ -178,10 +181,11 @@ Public Class FrmmainTests
         Assert.Empty(answers)
         Assert.True(File.Exists(source))
         Assert.Equal(1, f.dv.RowCount)
-        Directory.CreateDirectory(f.txtsakifold.Text)
+        ' The unchanged name is already taken in the chosen folder, so the photo is numbered.
+        Photo("nodate.jpg", "missing\a.jpg")
         Answer(DialogResult.OK)
         f.btnOK.PerformClick()
-        Assert.True(File.Exists(Path.Combine(dir, "missing", "a.jpg")))
+        Assert.True(File.Exists(Path.Combine(dir, "missing", "a(2).jpg")))
         Assert.False(File.Exists(source))
     End Sub
 
