@@ -276,9 +276,9 @@ Public Class frmmain
             fname = dv.CurrentCell.Value
             dv.CurrentCell = dv(1, index)
             If rbtnsakifold1.Checked = True Then
-                newname = (System.IO.Path.GetDirectoryName(fname) & "\" & dv.CurrentCell.Value.ToString & dv(2, index).Value.ToString).ToString
+                newname = System.IO.Path.GetDirectoryName(fname) & "\" & dv.CurrentCell.Value.ToString & dv(2, index).Value.ToString
             Else
-                newname = (txtsakifold.Text & "\" & dv.CurrentCell.Value.ToString & dv(2, index).Value.ToString).ToString
+                newname = txtsakifold.Text & "\" & dv.CurrentCell.Value.ToString & dv(2, index).Value.ToString
             End If
 
             '重複チェック.
