@@ -183,14 +183,7 @@ Public Class frmmain
     ''' checked.
     ''' </summary>
     Private Function chkjpeg(ByVal strpath As String) As Boolean
-        Dim chk As Boolean = True
-
-        If Strings.Right(strpath.ToUpper, 4) = ".jpg".ToUpper Or Strings.Right(strpath.ToUpper, 5) = ".jpeg".ToUpper Then
-            chk = True
-        Else
-            chk = False
-        End If
-        Return chk
+        Return Strings.Right(strpath.ToUpper, 4) = ".JPG" Or Strings.Right(strpath.ToUpper, 5) = ".JPEG"
     End Function
 
     Private Sub dv_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dv.CellMouseDoubleClick
