@@ -30,7 +30,7 @@ Partial Class frmmain
         Me.folderopen = New System.Windows.Forms.ToolStripMenuItem
         Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.終了XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ツールTToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.編集EToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.リストから削除CToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.リストを初期化するOToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
@@ -97,7 +97,7 @@ Partial Class frmmain
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ファイルFToolStripMenuItem, Me.ツールTToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ファイルFToolStripMenuItem, Me.編集EToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(836, 24)
@@ -135,12 +135,12 @@ Partial Class frmmain
         Me.終了XToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.終了XToolStripMenuItem.Text = "終了(&X)"
         '
-        'ツールTToolStripMenuItem
+        '編集EToolStripMenuItem
         '
-        Me.ツールTToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.リストから削除CToolStripMenuItem, Me.リストを初期化するOToolStripMenuItem})
-        Me.ツールTToolStripMenuItem.Name = "ツールTToolStripMenuItem"
-        Me.ツールTToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
-        Me.ツールTToolStripMenuItem.Text = "編集(&E)"
+        Me.編集EToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.リストから削除CToolStripMenuItem, Me.リストを初期化するOToolStripMenuItem})
+        Me.編集EToolStripMenuItem.Name = "編集EToolStripMenuItem"
+        Me.編集EToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
+        Me.編集EToolStripMenuItem.Text = "編集(&E)"
         '
         'リストから削除CToolStripMenuItem
         '
@@ -692,7 +692,7 @@ Partial Class frmmain
     Friend WithEvents folderopen As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ツールTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 編集EToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents リストから削除CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents リストを初期化するOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents gboxgetfile As System.Windows.Forms.GroupBox
