@@ -37,7 +37,7 @@ Partial Class frmmain
         Me.gboxgetfile = New System.Windows.Forms.GroupBox
         Me.btngetfold = New System.Windows.Forms.Button
         Me.btngetfile = New System.Windows.Forms.Button
-        Me.gbox2 = New System.Windows.Forms.GroupBox
+        Me.gboxlist = New System.Windows.Forms.GroupBox
         Me.dv = New System.Windows.Forms.DataGridView
         Me.nowname = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.aftername = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -85,7 +85,7 @@ Partial Class frmmain
         Me.クリア = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.gboxgetfile.SuspendLayout()
-        Me.gbox2.SuspendLayout()
+        Me.gboxlist.SuspendLayout()
         CType(Me.dv, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gboxikkatsu.SuspendLayout()
         Me.gboxOK.SuspendLayout()
@@ -192,15 +192,15 @@ Partial Class frmmain
         Me.btngetfile.Text = "ファイルの追加"
         Me.btngetfile.UseVisualStyleBackColor = True
         '
-        'gbox2
+        'gboxlist
         '
-        Me.gbox2.Controls.Add(Me.dv)
-        Me.gbox2.Location = New System.Drawing.Point(0, 90)
-        Me.gbox2.Name = "gbox2"
-        Me.gbox2.Size = New System.Drawing.Size(824, 251)
-        Me.gbox2.TabIndex = 2
-        Me.gbox2.TabStop = False
-        Me.gbox2.Text = "リネームファイル一覧"
+        Me.gboxlist.Controls.Add(Me.dv)
+        Me.gboxlist.Location = New System.Drawing.Point(0, 90)
+        Me.gboxlist.Name = "gboxlist"
+        Me.gboxlist.Size = New System.Drawing.Size(824, 251)
+        Me.gboxlist.TabIndex = 2
+        Me.gboxlist.TabStop = False
+        Me.gboxlist.Text = "リネームファイル一覧"
         '
         'dv
         '
@@ -657,7 +657,7 @@ Partial Class frmmain
         Me.Controls.Add(Me.gboxdate)
         Me.Controls.Add(Me.gboxOK)
         Me.Controls.Add(Me.gboxikkatsu)
-        Me.Controls.Add(Me.gbox2)
+        Me.Controls.Add(Me.gboxlist)
         Me.Controls.Add(Me.gboxgetfile)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.MenuStrip1)
@@ -669,7 +669,7 @@ Partial Class frmmain
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
         Me.gboxgetfile.ResumeLayout(False)
-        Me.gbox2.ResumeLayout(False)
+        Me.gboxlist.ResumeLayout(False)
         CType(Me.dv, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gboxikkatsu.ResumeLayout(False)
         Me.gboxikkatsu.PerformLayout()
@@ -696,7 +696,7 @@ Partial Class frmmain
     Friend WithEvents リストから削除CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents リストを初期化するOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents gboxgetfile As System.Windows.Forms.GroupBox
-    Friend WithEvents gbox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents gboxlist As System.Windows.Forms.GroupBox
     Friend WithEvents gboxOK As System.Windows.Forms.GroupBox
     Friend WithEvents gboxikkatsu As System.Windows.Forms.GroupBox
     Friend WithEvents dv As System.Windows.Forms.DataGridView
